@@ -9,6 +9,7 @@ Imports System.Web.UI.WebControls
 Namespace ASP
 Public Class pharmacystore_grnsearch_aspx
     Inherits Global.PharmacyStore_GRNSearch
+    Implements System.Web.SessionState.IRequiresSessionState
 
     Private Shared __initialized As Boolean
     Private Shared __stringResource As Object
