@@ -8,7 +8,7 @@ Namespace Cylaza.Mediware.CAS.Domain
                         "FROM grn g JOIN grn_item i ON i.gr_no = g.gr_no " &
                         "WHERE g.gr_storecounter = @store AND g.grd_date BETWEEN @fromdate AND @todate AND (@grnno = '' OR g.gr_no = CAST(NULLIF(@grnno, '') AS integer)) " &
                         "ORDER BY g.gr_no, i.grc_slno",
-                        New NpgsqlParameter("store", storeCounter), New NpgsqlParameter("fromdate", fromDate.Date), New NpgsqlParameter("todate", toDate.Date), New NpgsqlParameter("grnno", grnNo.Trim()))
+                        New NpgsqlParameter("store", storeCounter), New NpgsqlParameter("fromdate", fromDate), New NpgsqlParameter("todate", toDate), New NpgsqlParameter("grnno", grnNo))
         End Function
 
         Public Function GetTemGrnDetails(ByVal grcSlno As String, ByVal itCode As String) As DataTable
