@@ -13,9 +13,10 @@ Public Class Site
         Return Date.Today.AddDays(days).ToString("dd/MM/yyyy", Globalization.CultureInfo.InvariantCulture)
     End Function
 
+    Shared ReadOnly ConnectionString As String = XDocument.Load(IO.Path.Combine(Root, "site", "web.config"))...<add>.First(Function(a) a.@name = "PharmacyStore").@connectionString
+
     Public Shared Sub Sql(ByVal text As String, ByVal ParamArray values() As Object)
-        Dim config = XDocument.Load(IO.Path.Combine(Root, "site", "web.config"))
-        Using con As New NpgsqlConnection(config...<add>.First(Function(a) a.@name = "PharmacyStore").@connectionString), cmd As New NpgsqlCommand(text, con)
+        Using con As New NpgsqlConnection(ConnectionString), cmd As New NpgsqlCommand(text, con)
             For i = 0 To values.Length - 1
                 cmd.Parameters.AddWithValue("p" & i, values(i))
             Next
