@@ -2,7 +2,7 @@
 # Installs what is missing, builds the site and starts it on http://127.0.0.1:8080 with PostgreSQL and the schema.
 set -euo pipefail
 cd "$(dirname "$0")/.."
-if ! command -v mono fastcgi-mono-server4 nginx llvm-rc >/dev/null || ! pg_lsclusters -h 2>/dev/null | grep -q .; then
+if ! type -P mono fastcgi-mono-server4 nginx llvm-rc >/dev/null || ! pg_lsclusters -h 2>/dev/null | grep -q .; then
   apt-get update
   DEBIAN_FRONTEND=noninteractive apt-get install -y mono-complete mono-fastcgi-server4 nginx-light llvm postgresql
 fi
