@@ -57,6 +57,10 @@ Partial Public Class PharmacyStore_GRNSearch
         Catch ex As Exception
             Dim _genFun As New GenFunction
             _genFun.AddToLogFile("Method : " + System.Reflection.MethodBase.GetCurrentMethod().Name + " , Exception: " + ex.Message + " Exception Path : " + Web.HttpContext.Current.Request.RawUrl, ex, "", "")
+            rptGRNWiseSearch.DataSource = Nothing
+            rptGRNWiseSearch.DataBind()
+            _genFun.RunScript(Page, "ShowError('Error','" + Web.HttpUtility.JavaScriptStringEncode(ex.Message) + "');", True)
+            _genFun.RunScript(Page, "$('#GRNSearchResultdiv').hide();", False)
         End Try
     End Sub
     Protected Sub btnClear_ServerClick(sender As Object, e As EventArgs) Handles btnClear.ServerClick
@@ -67,7 +71,7 @@ Partial Public Class PharmacyStore_GRNSearch
         loadful()
 
     End Sub
-    <System.Web.Services.WebMethod()> _
+    <System.Web.Services.WebMethod(EnableSession:=True)> _
     Public Shared Function GetTemGrnDetl(grcSlno As String, itCode As String) As String
         Dim sb As New System.Text.StringBuilder()
         Dim dt As New DataTable
@@ -76,6 +80,7 @@ Partial Public Class PharmacyStore_GRNSearch
         Dim decDigits As Integer = 2
         Dim strr As String
         Dim _PurchaseOrderBLL As New Cylaza.Mediware.CAS.Domain.GRNSearchBLL
+        Call New GenFunction().CheckSession()
         dt = _PurchaseOrderBLL.GetTemGrnDetails(grcSlno, itCode)
 
         If Not IsNothing(dt) Then

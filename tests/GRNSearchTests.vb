@@ -89,19 +89,20 @@ Public Class GRNSearchTests
         Site.Sql("INSERT INTO grn_batch SELECT grc_slno, 'B-' || gr_no, DATE '2028-01-31', 10, 2, 2.5, 1.2, 0.5, 3 FROM grn_item WHERE gr_no IN (900501, 900502)")
         Dim user As New Site()
         Dim page = user.Open("T-DETAIL")
-        Dim details = Function(item As String)
+        Dim details = Function(item As String, sender As Site)
                           Dim slno = Regex.Match(page, "hidgrcSlno[^>]*value=""(\d+)""\s*/>\s*<input[^>]*value=""" & item & """").Groups(1).Value
                           Dim request As New HttpRequestMessage(HttpMethod.Post, "PharmacyStore/GRNSearch.aspx/GetTemGrnDetl") With {
                               .Content = New StringContent("{""grcSlno"":""" & slno & """,""itCode"":""" & item & """}", Text.Encoding.UTF8, "application/json")}
-                          Return Regex.Unescape(user.Send(request))
+                          Return Regex.Unescape(sender.Send(request))
                       End Function
-        Dim batchRequired = details("PARA500")
+        Dim batchRequired = details("PARA500", user)
         Assert.Contains(">B-900501</td>", batchRequired)
         Assert.Contains(">31/01/2028</td>", batchRequired)
         Assert.Contains(">25.70</td>", batchRequired)
-        Dim noBatch = details("COTTON")
+        Dim noBatch = details("COTTON", user)
         Assert.DoesNotContain("B-900502", noBatch)
         Assert.Contains(">25.70</td>", noBatch)
-        Assert.Contains("No Data Found", details("GAUZE"))
+        Assert.Contains("No Data Found", details("GAUZE", user))
+        Assert.DoesNotContain("B-900501", details("PARA500", New Site()))
     End Sub
 End Class
