@@ -79,9 +79,9 @@ Partial Public Class PharmacyStore_GRNSearch
         Dim value As Double
         Dim decDigits As Integer = 2
         Dim strr As String
-        Dim _PurchaseOrderBLL As New Cylaza.Mediware.CAS.Domain.GRNSearchBLL
+        Dim _GRNsearchBLL As New Cylaza.Mediware.CAS.Domain.GRNSearchBLL
         Call New GenFunction().CheckSession()
-        dt = _PurchaseOrderBLL.GetTemGrnDetails(grcSlno, itCode)
+        dt = _GRNsearchBLL.GetTemGrnDetails(grcSlno, itCode)
 
         If Not IsNothing(dt) Then
 
