@@ -11,7 +11,6 @@ Partial Public Class PharmacyStore_GRNSearch
                 loadful()
             End If
         Catch ex As Exception
-            Dim _genFun As New GenFunction
             _genFun.AddToLogFile("Method : " + System.Reflection.MethodBase.GetCurrentMethod().Name + " , Exception: " + ex.Message + " Exception Path : " + Web.HttpContext.Current.Request.RawUrl, ex, "", "")
         End Try
     End Sub
@@ -24,7 +23,6 @@ Partial Public Class PharmacyStore_GRNSearch
                 loadful()
             End If
         Catch ex As Exception
-            Dim _genFun As New GenFunction
             _genFun.AddToLogFile("Method : " + System.Reflection.MethodBase.GetCurrentMethod().Name + " , Exception: " + ex.Message + " Exception Path : " + Web.HttpContext.Current.Request.RawUrl, ex, "", "")
         End Try
     End Sub
@@ -55,7 +53,6 @@ Partial Public Class PharmacyStore_GRNSearch
                 _genFun.RunScript(Page, "$('#GRNSearchResultdiv').hide();", False) ' to hide grn data div if grn is deleted 
             End If
         Catch ex As Exception
-            Dim _genFun As New GenFunction
             _genFun.AddToLogFile("Method : " + System.Reflection.MethodBase.GetCurrentMethod().Name + " , Exception: " + ex.Message + " Exception Path : " + Web.HttpContext.Current.Request.RawUrl, ex, "", "")
             rptGRNWiseSearch.DataSource = Nothing
             rptGRNWiseSearch.DataBind()
