@@ -17,8 +17,7 @@ Partial Public Class PharmacyStore_GRNSearch
     Protected Sub GRNsearchBtn_ServerClick(sender As Object, e As EventArgs) Handles GRNsearchBtn.ServerClick
         Try
             If Trim(GRNsearchTxt.Value).Length > 0 Then
-                Dim msg As String = GRNsearchTxt.Value
-                Call loadful(msg)
+                Call loadful(GRNsearchTxt.Value)
             Else
                 loadful()
             End If
@@ -32,7 +31,6 @@ Partial Public Class PharmacyStore_GRNSearch
         Try
             Dim _dt As DataTable
             Dim _GRNsearchBLL As Cylaza.Mediware.CAS.Domain.GRNSearchBLL
-            _dt = New DataTable
             _GRNsearchBLL = New Cylaza.Mediware.CAS.Domain.GRNSearchBLL
 
             If _genFun.ConvertToDate(txtFdate.Value.Trim(), Fromdate, "dd/MM/yyyy") = False Then
@@ -71,11 +69,10 @@ Partial Public Class PharmacyStore_GRNSearch
     <System.Web.Services.WebMethod(EnableSession:=True)> _
     Public Shared Function GetTemGrnDetl(grcSlno As String, itCode As String) As String
         Dim sb As New System.Text.StringBuilder()
-        Dim dt As New DataTable
+        Dim dt As DataTable
         Dim dr As DataRow
         Dim value As Double
         Dim decDigits As Integer = 2
-        Dim strr As String
         Dim _GRNsearchBLL As New Cylaza.Mediware.CAS.Domain.GRNSearchBLL
         Call New GenFunction().CheckSession()
         dt = _GRNsearchBLL.GetTemGrnDetails(grcSlno, itCode)
@@ -118,8 +115,7 @@ Partial Public Class PharmacyStore_GRNSearch
             End If
             sb.AppendLine("</table>")
         End If
-        strr = sb.ToString()
-        Return strr
+        Return sb.ToString()
 
     End Function
 
